@@ -4,11 +4,10 @@ Imports NexusDB.ADOProvider
 Namespace Pritetro
 
     ''' <summary>
-    ''' Both constructors are private, so only code inside Client can create instances. Every
-    ''' property stays at its default until assigned.
+    ''' The constructor from a company row is private, so only code inside Client can use it.
+    ''' Every property stays at its default until assigned.
     ''' </summary>
-    <Serializable>
-    Public Class Client
+    Partial Public Class Client
 #Region "Properties"
         Public Property CompanyName As String
 
@@ -29,9 +28,6 @@ Namespace Pritetro
 
         End Sub
 
-        Private Sub New()
-
-        End Sub
 #End Region
 
 

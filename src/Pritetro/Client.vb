@@ -1,5 +1,5 @@
 Namespace Pritetro
-<System.Serializable()> Public Class Client
+<System.Serializable()> Partial Public Class Client
 
     Property TradingName As String
         Get

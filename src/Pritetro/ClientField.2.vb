@@ -3,27 +3,6 @@ Imports DevExpress.Xpo.DB.Helpers
 Namespace Pritetro
 
 
-    Public Enum ClientFieldType
-        CompanyName
-        NumEmployees
-        Contact
-        PhoneNumber
-        EmailAddress
-        IndustrySector
-        CompanyType
-        BusinessUnit
-        GoodsDescription
-        RevenueCenterLowerLimit
-        FirstBlankBatchNoSysID
-        FirstBlankOrderNum
-    End Enum
-
-    Public Enum PRITETROFieldSelection
-        Equal
-        BMSValue
-        PRITETROValue
-    End Enum
-
     Public Class ClientFieldCollection
         Inherits BindingList(Of ClientField)
         Friend BMSClient As Data.Objects.Entity

@@ -29,5 +29,17 @@ Public Enum ClientFieldType
     ElteraBusinessUnit
     CompanyTypeTitle
     IndustrySectorTitle
+    CompanyName
+    NumEmployees
+    Contact
+    PhoneNumber
+    EmailAddress
+    IndustrySector
+    CompanyType
+    BusinessUnit
+    GoodsDescription
+    RevenueCenterLowerLimit
+    FirstBlankBatchNoSysID
+    FirstBlankOrderNum
 End Enum
 End Namespace
