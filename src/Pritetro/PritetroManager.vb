@@ -90,7 +90,7 @@ Namespace Pritetro
         ''' <param name="Database"></param>
         ''' <returns></returns>
         Public Function Exists(Database As String) As Boolean
-            If Directory.Exists(ServerPath() + Database) Then
+            If Directory.Exists(Path.Combine(ServerPath(), Database)) Then
                 Return True
             End If
             Return False
