@@ -18,7 +18,7 @@ Namespace NexusDB.ADOProvider
         Private Const AliasFileName As String = "nexusdb-standin.sqlite3"
         Private ReadOnly fServer As String = ""
         Private ReadOnly fDatabase As String = ""
-        Private fReaders As New List(Of NxDataReader)
+        Private ReadOnly fReaders As New List(Of NxDataReader)
         Friend Sqlite As SqliteConnection
 
         Public Sub New(connectionString As String)
