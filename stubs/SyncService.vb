@@ -82,28 +82,26 @@ Public Class SyncServiceStandIn
             Case "SyncGetMaxNSOSeqWithNSOFile"
                 Return fAnswered
             Case "GetOrderInfoForFailedMessage"
-                Return Answered(arguments.Single(), Nothing)
+                Return Answered(arguments.Single(), {})
         End Select
         Dim header = arguments.First(Function(a) a.Name.LocalName = "pHeader" OrElse a.Name.LocalName = "myHeader2")
         Dim others = arguments.Where(Function(a) a IsNot header).SelectMany(Function(a) If(a.HasElements, a.Elements(), {a}))
-        Return Answered(header, others.Select(Function(a) a.Value).ToList())
+        Return Answered(header, others.Select(Function(a) a.Value))
     End Function
 
     ''' <summary>
-    ''' The members received, in their order and names, with SyncStatus true and, for a header,
-    ''' the time of the answer and the call's other arguments.
+    ''' The members received, in their order and names, with SyncStatus true and, where it has them
+    ''' (a header does), the time of the answer and the call's other arguments.
     ''' </summary>
-    Private Shared Function Answered(received As XElement, otherArguments As List(Of String)) As Object()
+    Private Shared Function Answered(received As XElement, otherArguments As IEnumerable(Of String)) As Object()
         For Each member In received.Elements()
             Select Case member.Name.LocalName
                 Case "SyncStatus"
                     member.Value = "true"
                 Case "ResponseDateTime"
-                    If otherArguments Is Nothing Then Continue For
                     member.Attribute(Instance + "nil")?.Remove()
                     member.Value = DateTime.Now.ToString("s")
                 Case "SyncStringArray"
-                    If otherArguments Is Nothing Then Continue For
                     member.Attribute(Instance + "nil")?.Remove()
                     member.ReplaceNodes(otherArguments.Select(Function(a) New XElement(Arrays + "string", a)))
             End Select
