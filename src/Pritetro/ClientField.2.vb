@@ -48,12 +48,12 @@ Namespace Pritetro
 
 
         ''' <summary>
-        ''' Equal copies the BMS value into PRITETRO and PRITETROValue copies the PRITETRO value into BMS.
-        ''' BMSValue matches no branch, so that field is left unchanged.
+        ''' BMSValue copies the BMS value into PRITETRO and PRITETROValue copies the PRITETRO value into BMS.
+        ''' Equal matches no branch, so that field is left unchanged.
         ''' </summary>
         Sub UpdateValuesUsingFieldSelection()
             For Each item As ClientField In Me
-                If item.FieldSelection = PRITETROFieldSelection.Equal Then
+                If item.FieldSelection = PRITETROFieldSelection.BMSValue Then
                     item.PRITETROValue = item.BMSValue
                 ElseIf item.FieldSelection = PRITETROFieldSelection.PRITETROValue Then
                     item.BMSValue = item.PRITETROValue

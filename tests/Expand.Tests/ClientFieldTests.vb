@@ -53,7 +53,7 @@ Public Class ClientFieldTests
 
         Assert.Equal("22", entity.ABN)
         Assert.Equal("33", entity.ACN)
-        Assert.Equal("44", quoteClient.ACN)
+        Assert.Equal("33", quoteClient.ACN)
         Assert.Equal("55", quoteClient.CIDN)
     End Sub
 
