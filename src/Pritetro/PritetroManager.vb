@@ -442,9 +442,8 @@ Namespace Pritetro
                     ' #1 GET SITE DATA FOR VARIOUS FINANCIAL FIELDS
                     Command.CommandText = String.Format("SELECT GoodsDesc, InstallationRRP, EquipDealerParts, DealerPartsAmt, InstallComm, InstallationRRP, EquipComm, EquipRRP, MaintComm, MaintMonth, OrderId FROM OrderSites WHERE Id={0};", SiteID)
                     Reader = Command.ExecuteReader()
-                    ' Each early return hands back a partly filled SaleInfo. After this point
-                    ' OrderID is set but every money field is zero, including when the order has
-                    ' no discount rows.
+                    ' Each early return hands back a partly filled SaleInfo: after the second one
+                    ' OrderID is set but every money field is zero.
                     If Not Reader.Read Then
                         Return SalesInfo
                     End If
@@ -460,16 +459,11 @@ Namespace Pritetro
                     ' #3 GET DISCOUNT VALUES SYS/INST
                     Command.CommandText = String.Format("SELECT Discount, DiscountGroupId FROM OrderDiscount WHERE OrderId = {0};", SalesInfo.OrderID)
                     ReaderDisc = Command.ExecuteReader()
-                    If Not ReaderDisc.Read Then
-                        Return SalesInfo
-                    End If
 
+                    ' An order with no discount rows keeps both discounts at zero.
                     Dim EquipDisc As Decimal = 0
                     Dim InstallDisc As Decimal = 0
-                    ' Do...Loop While is needed because the first discount row was already
-                    ' consumed by the Read at 402; a plain While ReaderDisc.Read loop would skip
-                    ' that row.
-                    Do
+                    While ReaderDisc.Read
                         If ReaderDisc("DiscountGroupId") IsNot Nothing AndAlso ReaderDisc("DiscountGroupId") IsNot DBNull.Value Then
                             ' ~~ SEF TO AVOID SYSTEM NULL VALUES ON QUERY PREVENTING DATA READ EVENT
                             If Convert.ToString(ReaderDisc("DiscountGroupId")) = "Sys" Then
@@ -481,7 +475,7 @@ Namespace Pritetro
                                 InstallDisc = Convert.ToDecimal(ReaderDisc("Discount")) / 100
                             End If
                         End If
-                    Loop While ReaderDisc.Read
+                    End While
 
                     ' #4 SET VARIABLES FOR CALCULATIONS
 
@@ -536,8 +530,6 @@ Namespace Pritetro
                     ' This is the commission minus one month of service. Example: MaintComm 500
                     ' and MaintMonth 50 give 450.
                     SalesInfo.MaintenanceUpfrontCommission = MaintComm - MaintMonth
-
-
                 End Using
             End Using
 
@@ -627,15 +619,15 @@ Namespace Pritetro
                     Using Reader As NxDataReader = Command.ExecuteReader()
                         While Reader.Read()
                             ' CStr and CBool throw on DBNull, so every returned row must have
-                            ' these columns filled.
+                            ' TradingName and Archived filled. A missing address line or ABN reads as "".
                             Dim newClient = New Client(CInt(Reader("Id")), CStr(Reader("TradingName"))) With {.Archived = CBool(Reader("Archived"))}
 
-                            newClient.BusinessAddress.Line1 = CStr(Reader("BALine1"))
-                            newClient.BusinessAddress.Line2 = CStr(Reader("BALine2"))
-                            newClient.BusinessAddress.Suburb = CStr(Reader("BASuburb"))
-                            newClient.BusinessAddress.State = CStr(Reader("BAState"))
-                            newClient.BusinessAddress.PostCode = CStr(Reader("BAPostcode"))
-                            newClient.ABN = CStr(Reader("ABN"))
+                            newClient.BusinessAddress.Line1 = Convert.ToString(Reader("BALine1"))
+                            newClient.BusinessAddress.Line2 = Convert.ToString(Reader("BALine2"))
+                            newClient.BusinessAddress.Suburb = Convert.ToString(Reader("BASuburb"))
+                            newClient.BusinessAddress.State = Convert.ToString(Reader("BAState"))
+                            newClient.BusinessAddress.PostCode = Convert.ToString(Reader("BAPostcode"))
+                            newClient.ABN = Convert.ToString(Reader("ABN"))
 
                             results.Add(newClient)
                         End While
@@ -670,9 +662,9 @@ Namespace Pritetro
                     If CreateNew Then
                         ' The trailing SELECT returns the identity of the inserted row, which
                         ' ExecuteScalar reads below.
-                        Command.CommandText = "INSERT INTO Customer (TradingName, LegalName, ABN, ACN, CompanyTypeId, IndustrySectorId, CIDN, YearsEstablished, ElteraBusinessUnit, BALine1, BALine2, BASuburb, BAState, BAPostcode, PALine1, PALine2, PASuburb, PAState, PAPostcode, PAUseAddress, ContactName, ContactPhn, ContactFax, WebAddress) VALUES ( :TradingName, :LegalName, :ABN, :ACN, :CompanyTypeId, :IndustrySectorId, :CIDN, :YearsEstablished, :ElteraBusinessUnit, :BALine1, :BALine2, :BASuburb, :BAState, :BAPostCode, :PALine1, :PALine2, :PASuburb, :PAState, :PAPostCode, :PAUseAddress, :ContactName, :ContactPhn, :ContactFax, :WebAddress); SELECT Id FROM Customer WHERE ID=IDENTITY;"
+                        Command.CommandText = "INSERT INTO Customer (TradingName, LegalName, AEEmail, ABN, ACN, CompanyTypeId, IndustrySectorId, CIDN, YearsEstablished, ElteraBusinessUnit, BALine1, BALine2, BASuburb, BAState, BAPostcode, PALine1, PALine2, PASuburb, PAState, PAPostcode, PAUseAddress, ContactName, ContactPhn, ContactFax, WebAddress) VALUES ( :TradingName, :LegalName, :AEEmail, :ABN, :ACN, :CompanyTypeId, :IndustrySectorId, :CIDN, :YearsEstablished, :ElteraBusinessUnit, :BALine1, :BALine2, :BASuburb, :BAState, :BAPostCode, :PALine1, :PALine2, :PASuburb, :PAState, :PAPostCode, :PAUseAddress, :ContactName, :ContactPhn, :ContactFax, :WebAddress); SELECT Id FROM Customer WHERE ID=IDENTITY;"
                     Else
-                        Command.CommandText = "UPDATE Customer SET TradingName = :TradingName, LegalName = :LegalName, ABN = :ABN, ACN = :ACN, CompanyTypeId = :CompanyTypeId, IndustrySectorId = :IndustrySectorId, CIDN = :CIDN, YearsEstablished = :YearsEstablished, ElteraBusinessUnit = :ElteraBusinessUnit, BALine1 = :BALine1, BALine2 = :BALine2, BASuburb = :BASuburb, BAState = :BAState, BAPostcode = :BAPostcode, PALine1 = :PALine1, PALine2 = :PALine2, PASuburb = :PASuburb, PAState = :PAState, PAPostcode = :PAPostcode, PAUseAddress = :PAUseAddress, ContactName = :ContactName, ContactPhn = :ContactPhn, ContactFax = :ContactFax, WebAddress = :WebAddress WHERE Id = :Id;"
+                        Command.CommandText = "UPDATE Customer SET TradingName = :TradingName, LegalName = :LegalName, AEEmail = :AEEmail, ABN = :ABN, ACN = :ACN, CompanyTypeId = :CompanyTypeId, IndustrySectorId = :IndustrySectorId, CIDN = :CIDN, YearsEstablished = :YearsEstablished, ElteraBusinessUnit = :ElteraBusinessUnit, BALine1 = :BALine1, BALine2 = :BALine2, BASuburb = :BASuburb, BAState = :BAState, BAPostcode = :BAPostcode, PALine1 = :PALine1, PALine2 = :PALine2, PASuburb = :PASuburb, PAState = :PAState, PAPostcode = :PAPostcode, PAUseAddress = :PAUseAddress, ContactName = :ContactName, ContactPhn = :ContactPhn, ContactFax = :ContactFax, WebAddress = :WebAddress WHERE Id = :Id;"
                     End If
                     Command.Parameters.Add("LegalName", DbType.String).Value = Client.LegalName
                     Command.Parameters.Add("TradingName", DbType.String).Value = Client.TradingName
@@ -740,8 +732,9 @@ Namespace Pritetro
                     ' This is the order-level form of the site sale price in GetSaleData, with
                     ' dealer parts summed over all sites. Example: EquipRRP 5000, sites with 1000
                     ' and 500 dealer parts, Sys 20, InstallCost 1000, Inst 10 gives 3500*0.2 +
-                    ' 1500 + 1000*0.1 = 2300.
-                    Command.CommandText = $"Select Orders.Id, OrderNum, OrderSeq, ((Orders.EquipRRP -  SUM(OrderSites.EquipDealerParts))  * (SysDiscount.Discount / 100)) + SUM(OrderSites.EquipDealerParts) + (Orders.InstallCost * (InstDiscount.Discount / 100)) As SalePrice, Vendor.Name As Vendor, FundingType.Description As FundingType, LeaseType.Description As LeaseType  FROM Orders LEFT JOIN OrderSites On Orders.Id=OrderSites.OrderId LEFT JOIN FundingType On Orders.FundingType=FundingType.Id LEFT JOIN LeaseType On Orders.LeaseType=LeaseType.Id LEFT JOIN Vendor On Orders.VendorId=Vendor.Id LEFT JOIN OrderDiscount As SysDiscount On Orders.Id=SysDiscount.OrderId And SysDiscount.DiscountGroupId='Sys' LEFT JOIN OrderDiscount AS InstDiscount ON Orders.Id=InstDiscount.OrderId AND InstDiscount.DiscountGroupId='Inst' WHERE CustId={ClientID} GROUP BY Orders.Id,OrderNum, OrderSeq, EquipRRP, Discount, InstDiscount.Discount, InstallCost, Name, Description,LeaseType.Description"
+                    ' 1500 + 1000*0.1 = 2300. A missing discount row or site counts as zero, as in
+                    ' GetSaleData.
+                    Command.CommandText = $"Select Orders.Id, OrderNum, OrderSeq, ((Orders.EquipRRP -  COALESCE(SUM(OrderSites.EquipDealerParts), 0))  * (COALESCE(SysDiscount.Discount, 0) / 100)) + COALESCE(SUM(OrderSites.EquipDealerParts), 0) + (Orders.InstallCost * (COALESCE(InstDiscount.Discount, 0) / 100)) As SalePrice, Vendor.Name As Vendor, FundingType.Description As FundingType, LeaseType.Description As LeaseType  FROM Orders LEFT JOIN OrderSites On Orders.Id=OrderSites.OrderId LEFT JOIN FundingType On Orders.FundingType=FundingType.Id LEFT JOIN LeaseType On Orders.LeaseType=LeaseType.Id LEFT JOIN Vendor On Orders.VendorId=Vendor.Id LEFT JOIN OrderDiscount As SysDiscount On Orders.Id=SysDiscount.OrderId And SysDiscount.DiscountGroupId='Sys' LEFT JOIN OrderDiscount AS InstDiscount ON Orders.Id=InstDiscount.OrderId AND InstDiscount.DiscountGroupId='Inst' WHERE CustId={ClientID} GROUP BY Orders.Id,OrderNum, OrderSeq, EquipRRP, Discount, InstDiscount.Discount, InstallCost, Name, Description,LeaseType.Description"
 
                     Using Reader As NxDataReader = Command.ExecuteReader()
                         While Reader.Read()

@@ -102,7 +102,7 @@ Public Class PritetroManagerTests
     Private Shared Function NewClient(tradingName As String) As Client
         Dim result As New Client(0, tradingName) With {.ABN = "11 222", .LegalName = "Legal " & tradingName, .CompanyTypeId = 2,
             .IndustrySectorId = 4, .YearsEstablished = 12, .ElteraBusinessUnit = "BU1", .ContactName = "Ann", .WebAddress = "acme.example",
-            .UseBAforPostal = True, .CIDN = "C9"}
+            .UseBAforPostal = True, .CIDN = "C9", .AEEmail = "ae@acme.example"}
         result.BusinessAddress = New Address With {.Line1 = "1 Main St", .Line2 = "", .Suburb = "Carlton", .State = "VIC", .PostCode = "3053"}
         result.PostalAddress.Line1 = "PO Box 1"
         Return result
@@ -113,12 +113,14 @@ Public Class PritetroManagerTests
         Dim saved = NewClient("Acme One")
         Dim id = Manager.UpdateClient(Db.AliasName, saved)
         Assert.True(id > 0)
+        Assert.Equal("ae@acme.example", Manager.GetClient(Db.AliasName, id).AEEmail)
         saved.ID = id
         saved.ABN = "99"
+        saved.AEEmail = "ann@acme.example"
         Assert.Equal(id, Manager.UpdateClient(Db.AliasName, saved))
 
         Dim found = Manager.GetClient(Db.AliasName, id)
-        Assert.Equal({"Acme One", "99", "Legal Acme One", "Carlton", "PO Box 1", "", "Ann", "acme.example", "C9", "BU1", ""},
+        Assert.Equal({"Acme One", "99", "Legal Acme One", "Carlton", "PO Box 1", "", "Ann", "acme.example", "C9", "BU1", "ann@acme.example"},
                      {found.TradingName, found.ABN, found.LegalName, found.BusinessAddress.Suburb, found.PostalAddress.Line1,
                       found.PostalAddress.Suburb, found.ContactName, found.WebAddress, found.CIDN, found.ElteraBusinessUnit, found.AEEmail})
         Assert.Equal({2, 4, 12}, {found.CompanyTypeId, found.IndustrySectorId, found.YearsEstablished})
@@ -131,9 +133,11 @@ Public Class PritetroManagerTests
         Manager.UpdateClient(Db.AliasName, NewClient("acme Two"))
         Manager.UpdateClient(Db.AliasName, NewClient("ACME\Three"))
         Manager.UpdateClient(Db.AliasName, NewClient("Bolt"))
+        Manager.UpdateClient(Db.AliasName, New Client(0, "acme Four"))
 
         Dim found = Manager.GetClients(Db.AliasName, "Acme")
         Assert.Contains(found, Function(c) c.TradingName = "acme Two" AndAlso c.BusinessAddress.Suburb = "Carlton" AndAlso Not c.Archived)
+        Assert.Contains(found, Function(c) c.TradingName = "acme Four" AndAlso c.ABN = "")
         Assert.DoesNotContain(found, Function(c) c.TradingName = "Bolt" OrElse c.TradingName = "Acme Ordered")
         Assert.Equal("ACME\Three", Manager.GetClients(Db.AliasName, "acme\").Single().TradingName)
     End Sub
@@ -143,6 +147,7 @@ Public Class PritetroManagerTests
         Dim order = Manager.GetOrders(Db.AliasName, 50).Single()
         Assert.Equal({"120-3", "Finance", "Operating", "Tel Co"}, {order.OrderTitle, order.FinanceType, order.LeaseType, order.Vendor})
         Assert.Equal(2300D, order.SalePrice)
+        Assert.Equal({200D, 80D}, Manager.GetOrders(Db.AliasName, 51).OrderBy(Function(o) o.ID).Select(Function(o) o.SalePrice))
 
         Assert.Equal({"10:Head office:PBX system", "11:Branch:Handsets"},
                      Manager.GetSites(Db.AliasName, 1).Select(Function(s) $"{s.ID}:{s.SiteName}:{s.GoodsDescription}").OrderBy(Function(s) s))
@@ -158,7 +163,8 @@ Public Class PritetroManagerTests
 
         Dim undiscounted = Manager.GetSaleData(Db.AliasName, 12)
         Assert.Equal(2, undiscounted.OrderID)
-        Assert.Null(undiscounted.GoodsDescription)
+        Assert.Equal("Spare", undiscounted.GoodsDescription)
+        Assert.Equal({200D, 100D}, {undiscounted.SalePrice, undiscounted.GrossRevenue})
     End Sub
 
     <Fact>

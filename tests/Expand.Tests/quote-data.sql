@@ -6,10 +6,10 @@ INSERT INTO Customer (OrderId, TradingName, ABN, BALine1, BALine2, BASuburb, BAS
 INSERT INTO FundingType VALUES (1, 'Finance');
 INSERT INTO LeaseType VALUES (2, 'Operating');
 INSERT INTO Vendor VALUES (3, 'Tel Co', 'PBX'), (4, 'Other', 'KEY');
-INSERT INTO Orders VALUES (1, 120, 3, 50, 5000, 1000, 1, 2, 3, 36, 2), (2, 121, 1, 51, 0, 0, 1, 2, 3, 12, 1);
-INSERT INTO OrderSites VALUES (10, 1, 'PBX system', 4000, 1000, 300, 200, 400, 4000, 500, 50), (11, 1, 'Handsets', 0, 500, 0, 0, 0, 1000, 0, 0), (12, 2, 'Spare', 0, 0, 0, 0, 0, 0, 0, 0);
+INSERT INTO Orders VALUES (1, 120, 3, 50, 5000, 1000, 1, 2, 3, 36, 2), (2, 121, 1, 51, 0, 0, 1, 2, 3, 12, 1), (3, 122, 1, 51, 800, 100, 1, 2, 3, 12, 1);
+INSERT INTO OrderSites VALUES (10, 1, 'PBX system', 4000, 1000, 300, 200, 400, 4000, 500, 50), (11, 1, 'Handsets', 0, 500, 0, 0, 0, 1000, 0, 0), (12, 2, 'Spare', 0, 200, 0, 100, 0, 0, 0, 0);
 INSERT INTO Site VALUES (10, 1, 'Head office'), (11, 1, 'Branch'), (12, 2, 'Spare');
-INSERT INTO OrderDiscount VALUES (1, 'Sys', 20), (1, 'Inst', 10);
+INSERT INTO OrderDiscount VALUES (1, 'Sys', 20), (1, 'Inst', 10), (3, 'Sys', 10);
 INSERT INTO VendorInfo VALUES (3, true, false), (4, false, false), (5, true, true);
 INSERT INTO OrderSiteSystem VALUES (10, 'H100', 4);
 INSERT INTO VendorPart3 VALUES (3, 'H100', 1, 'Handset old', 10, 20), (3, 'H100', 2, 'Handset', 12, 25);
