@@ -15,13 +15,14 @@ Namespace Pritetro
         Public Shared Property ServerAddress As String
             Get
                 If _ServerAddress = "" Then
-                    Dim regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\ExpandBMS")
-                    If regKey IsNot Nothing Then
-                        Dim obj As Object = regKey.GetValue("PRITETRONexusDBServerAddress", "", RegistryValueOptions.None)
-                        ' Non-string or empty registry values are ignored, and the loopback
-                        ' fallback below applies.
-                        If TypeOf obj Is String AndAlso CStr(obj) <> "" Then _ServerAddress = CStr(obj)
-                    End If
+                    Using regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\ExpandBMS")
+                        If regKey IsNot Nothing Then
+                            Dim obj As Object = regKey.GetValue("PRITETRONexusDBServerAddress", "", RegistryValueOptions.None)
+                            ' Non-string or empty registry values are ignored, and the loopback
+                            ' fallback below applies.
+                            If TypeOf obj Is String AndAlso CStr(obj) <> "" Then _ServerAddress = CStr(obj)
+                        End If
+                    End Using
                     If _ServerAddress = "" Then _ServerAddress = "127.0.0.1"
                 End If
                 Return _ServerAddress
@@ -32,9 +33,14 @@ Namespace Pritetro
         End Property
         Sub New(PRITETROFolderLocation As String)
             ' The port is fixed. The connection opens right away, so a server that cannot be
-            ' reached makes this constructor throw.
+            ' reached makes this constructor throw, after the connection is disposed.
             fConnection = New NxConnection("Native=True;Server=nexusdb@" & ServerAddress & ";Port=16000;Database=" & PRITETROFolderLocation & ";UserName=;PassWord=;")
-            fConnection.Open()
+            Try
+                fConnection.Open()
+            Catch
+                fConnection.Dispose()
+                Throw
+            End Try
         End Sub
         Public ReadOnly Property Connection As NxConnection
             Get

@@ -163,14 +163,15 @@ Namespace Pritetro
                     ' LIKE treats % and _ in the name as wildcards, so it can return other
                     ' schemas. The exact comparison below filters those out.
                     Command.CommandText = String.Format("select * from #schemas WHERE {0} like '{1}'", Field, If(Database, "").Replace("'", "''"))
-                    Dim reader = Command.ExecuteReader()
-                    While reader.Read()
-                        ' A match counts only when the name is equal to Database, not merely when
-                        ' the pattern matches it.
-                        If reader(Field)?.ToString() = Database Then
-                            Return True
-                        End If
-                    End While
+                    Using reader = Command.ExecuteReader()
+                        While reader.Read()
+                            ' A match counts only when the name is equal to Database, not merely when
+                            ' the pattern matches it.
+                            If reader(Field)?.ToString() = Database Then
+                                Return True
+                            End If
+                        End While
+                    End Using
                 End Using
             End Using
             Return False
@@ -188,8 +189,6 @@ Namespace Pritetro
                 Using command = New NxCommand(conn)
                     ' Id='OrderNum' selects the single counter row that holds both IDs.
                     command.CommandText = String.Format("SELECT {0}, {1} FROM ""AutoInc"" WHERE Id='OrderNum'", field_AutoInc_DbInstallationId, field_AutoInc_DbVersionId)
-                    command.ExecuteReader()
-
                     Using Reader As NxDataReader = command.ExecuteReader()
                         While Reader.Read()
                             ' Returning inside the loop gives the first matching row. When there
@@ -276,8 +275,9 @@ Namespace Pritetro
 
                 Using Command = New NxCommand(Conn)
                     ' There is no WHERE clause, so every AutoInc row gets the new ID. Five
-                    ' decimals matches the rounding in GetCurrentInstallationId.
-                    Command.CommandText = String.Format("UPDATE ""AutoInc"" SET ""{0}"" = {1:#0.00000}", field_AutoInc_DbInstallationId, DbInstallationId)
+                    ' decimals matches the rounding in GetCurrentInstallationId, with a point
+                    ' for the decimal separator whatever the culture.
+                    Command.CommandText = String.Format(Globalization.CultureInfo.InvariantCulture, "UPDATE ""AutoInc"" SET ""{0}"" = {1:#0.00000}", field_AutoInc_DbInstallationId, DbInstallationId)
                     Command.ExecuteNonQuery()
                 End Using
             End Using
@@ -294,8 +294,6 @@ Namespace Pritetro
 
                 Using command = New NxCommand(conn)
                     command.CommandText = String.Format("SELECT {0}, {1} FROM ""AutoInc"" WHERE Id='OrderNum'", field_AutoInc_DbInstallationId, field_AutoInc_DbVersionId)
-                    command.ExecuteReader()
-
                     Using Reader As NxDataReader = command.ExecuteReader()
                         While Reader.Read()
                             ' As in AliasGetDbInstallationId, the first OrderNum row is used. If
@@ -438,98 +436,104 @@ Namespace Pritetro
             Dim ReaderOrder As NxDataReader = Nothing
             Using TBSP = New PritetroDb(Database)
                 Using Command = New NxCommand(TBSP.Connection)
+                    Try
 
-                    ' #1 GET SITE DATA FOR VARIOUS FINANCIAL FIELDS
-                    Command.CommandText = String.Format("SELECT GoodsDesc, InstallationRRP, EquipDealerParts, DealerPartsAmt, InstallComm, InstallationRRP, EquipComm, EquipRRP, MaintComm, MaintMonth, OrderId FROM OrderSites WHERE Id={0};", SiteID)
-                    Reader = Command.ExecuteReader()
-                    ' Each early return hands back a partly filled SaleInfo: after the second one
-                    ' OrderID is set but every money field is zero.
-                    If Not Reader.Read Then
-                        Return SalesInfo
-                    End If
-
-                    ' #2 ADD INFO FROM ORDER ITSELF, MAINT TERM IS USED TO CALCULATE TOTAL MAINT FOR SITE
-                    SalesInfo.OrderID = Convert.ToInt32(Reader("OrderId"))
-                    Command.CommandText = String.Format("SELECT MaintTerm FROM Orders WHERE Id = {0};", SalesInfo.OrderID)
-                    ReaderOrder = Command.ExecuteReader()
-                    If Not ReaderOrder.Read Then
-                        Return SalesInfo
-                    End If
-
-                    ' #3 GET DISCOUNT VALUES SYS/INST
-                    Command.CommandText = String.Format("SELECT Discount, DiscountGroupId FROM OrderDiscount WHERE OrderId = {0};", SalesInfo.OrderID)
-                    ReaderDisc = Command.ExecuteReader()
-
-                    ' An order with no discount rows keeps both discounts at zero.
-                    Dim EquipDisc As Decimal = 0
-                    Dim InstallDisc As Decimal = 0
-                    While ReaderDisc.Read
-                        If ReaderDisc("DiscountGroupId") IsNot Nothing AndAlso ReaderDisc("DiscountGroupId") IsNot DBNull.Value Then
-                            ' ~~ SEF TO AVOID SYSTEM NULL VALUES ON QUERY PREVENTING DATA READ EVENT
-                            If Convert.ToString(ReaderDisc("DiscountGroupId")) = "Sys" Then
-                                ' Discount is stored as a percentage, so 15 becomes 0.15. Groups
-                                ' other than "Sys" and "Inst" are ignored, and if a group has more
-                                ' than one row the last one read wins.
-                                EquipDisc = Convert.ToDecimal(ReaderDisc("Discount")) / 100
-                            ElseIf Convert.ToString(ReaderDisc("DiscountGroupId")) = "Inst" Then
-                                InstallDisc = Convert.ToDecimal(ReaderDisc("Discount")) / 100
-                            End If
+                        ' #1 GET SITE DATA FOR VARIOUS FINANCIAL FIELDS
+                        Command.CommandText = String.Format("SELECT GoodsDesc, InstallationRRP, EquipDealerParts, DealerPartsAmt, InstallComm, InstallationRRP, EquipComm, EquipRRP, MaintComm, MaintMonth, OrderId FROM OrderSites WHERE Id={0};", SiteID)
+                        Reader = Command.ExecuteReader()
+                        ' Each early return hands back a partly filled SaleInfo: after the second one
+                        ' OrderID is set but every money field is zero.
+                        If Not Reader.Read Then
+                            Return SalesInfo
                         End If
-                    End While
 
-                    ' #4 SET VARIABLES FOR CALCULATIONS
+                        ' #2 ADD INFO FROM ORDER ITSELF, MAINT TERM IS USED TO CALCULATE TOTAL MAINT FOR SITE
+                        SalesInfo.OrderID = Convert.ToInt32(Reader("OrderId"))
+                        Command.CommandText = String.Format("SELECT MaintTerm FROM Orders WHERE Id = {0};", SalesInfo.OrderID)
+                        ReaderOrder = Command.ExecuteReader()
+                        If Not ReaderOrder.Read Then
+                            Return SalesInfo
+                        End If
 
-                    ' ~~ INIT VARIABLES FOR NICER CALC STATEMENTS
-                    Dim GoodsDesc As String = ""
-                    Dim InstallRRP As Decimal = 0
-                    Dim InstallCom As Decimal = 0
-                    Dim EquipComm As Decimal = 0
-                    Dim EquipRRP As Decimal = 0
-                    Dim EquipDealerPart As Decimal = 0
-                    Dim DealerPartAmt As Decimal = 0
-                    Dim MaintMonth As Decimal = 0
-                    Dim MaintTerm As Integer = 0
-                    Dim MaintTotal As Decimal = 0
-                    Dim MaintComm As Decimal = 0
+                        ' #3 GET DISCOUNT VALUES SYS/INST
+                        Command.CommandText = String.Format("SELECT Discount, DiscountGroupId FROM OrderDiscount WHERE OrderId = {0};", SalesInfo.OrderID)
+                        ReaderDisc = Command.ExecuteReader()
 
-                    SetValue(GoodsDesc, Reader("GoodsDesc")) ' In the order enter form. Variable is used for Handwritten quotes/order forms displayed on the UI
-                    SetValue(InstallRRP, Reader("InstallationRRP")) ' 1. Installation RRP*
-                    SetValue(InstallCom, Reader("InstallComm")) ' 7. Setting aside for commissions
-                    SetValue(EquipComm, Reader("EquipComm")) ' 9. Equipment commission
-                    SetValue(EquipRRP, Reader("EquipRRP")) ' 13. Equipment & Stock RRP <-- Get this is lnstallation are "both equipment + installation" (inst service)
-                    SetValue(EquipDealerPart, Reader("EquipDealerParts")) ' 14
-                    SetValue(DealerPartAmt, Reader("DealerPartsAmt")) ' 18. Setting aside for dealer equipment/part        
-                    SetValue(MaintMonth, Reader("MaintMonth")) ' 29. Monthly service
+                        ' An order with no discount rows keeps both discounts at zero.
+                        Dim EquipDisc As Decimal = 0
+                        Dim InstallDisc As Decimal = 0
+                        While ReaderDisc.Read
+                            If ReaderDisc("DiscountGroupId") IsNot Nothing AndAlso ReaderDisc("DiscountGroupId") IsNot DBNull.Value Then
+                                ' ~~ SEF TO AVOID SYSTEM NULL VALUES ON QUERY PREVENTING DATA READ EVENT
+                                If Convert.ToString(ReaderDisc("DiscountGroupId")) = "Sys" Then
+                                    ' Discount is stored as a percentage, so 15 becomes 0.15. Groups
+                                    ' other than "Sys" and "Inst" are ignored, and if a group has more
+                                    ' than one row the last one read wins.
+                                    EquipDisc = Convert.ToDecimal(ReaderDisc("Discount")) / 100
+                                ElseIf Convert.ToString(ReaderDisc("DiscountGroupId")) = "Inst" Then
+                                    InstallDisc = Convert.ToDecimal(ReaderDisc("Discount")) / 100
+                                End If
+                            End If
+                        End While
 
-                    SetValue(MaintTerm, ReaderOrder("MaintTerm")) ' See query above
-                    ' Example: 50 per month over a 36-month term gives 1800.
-                    MaintTotal = MaintMonth * MaintTerm ' 31 Service contract total
+                        ' #4 SET VARIABLES FOR CALCULATIONS
 
-                    SetValue(MaintComm, Reader("MaintComm"))
+                        ' ~~ INIT VARIABLES FOR NICER CALC STATEMENTS
+                        Dim GoodsDesc As String = ""
+                        Dim InstallRRP As Decimal = 0
+                        Dim InstallCom As Decimal = 0
+                        Dim EquipComm As Decimal = 0
+                        Dim EquipRRP As Decimal = 0
+                        Dim EquipDealerPart As Decimal = 0
+                        Dim DealerPartAmt As Decimal = 0
+                        Dim MaintMonth As Decimal = 0
+                        Dim MaintTerm As Integer = 0
+                        Dim MaintTotal As Decimal = 0
+                        Dim MaintComm As Decimal = 0
 
-                    ' Sale price - Established since mid 2012 as sum of equipment + installation prices at order time
-                    ' 0.07 * 4000 + (4000-1000)*0.15 = 730
+                        SetValue(GoodsDesc, Reader("GoodsDesc")) ' In the order enter form. Variable is used for Handwritten quotes/order forms displayed on the UI
+                        SetValue(InstallRRP, Reader("InstallationRRP")) ' 1. Installation RRP*
+                        SetValue(InstallCom, Reader("InstallComm")) ' 7. Setting aside for commissions
+                        SetValue(EquipComm, Reader("EquipComm")) ' 9. Equipment commission
+                        SetValue(EquipRRP, Reader("EquipRRP")) ' 13. Equipment & Stock RRP <-- Get this is lnstallation are "both equipment + installation" (inst service)
+                        SetValue(EquipDealerPart, Reader("EquipDealerParts")) ' 14
+                        SetValue(DealerPartAmt, Reader("DealerPartsAmt")) ' 18. Setting aside for dealer equipment/part        
+                        SetValue(MaintMonth, Reader("MaintMonth")) ' 29. Monthly service
 
-                    SalesInfo.SalePrice = InstallRRP * InstallDisc + (EquipRRP - EquipDealerPart) * EquipDisc + EquipDealerPart
+                        SetValue(MaintTerm, ReaderOrder("MaintTerm")) ' See query above
+                        ' Example: 50 per month over a 36-month term gives 1800.
+                        MaintTotal = MaintMonth * MaintTerm ' 31 Service contract total
 
-                    ' Sales comm==gross profit
-                    SalesInfo.GrossProfit = EquipComm ' Should only be equipment commission. Installation commission then becomes net dealer profit
+                        SetValue(MaintComm, Reader("MaintComm"))
 
-                    ' Gross Revenue
-                    SalesInfo.GrossRevenue = InstallCom + EquipComm + DealerPartAmt
+                        ' Sale price - Established since mid 2012 as sum of equipment + installation prices at order time
+                        ' 0.07 * 4000 + (4000-1000)*0.15 = 730
 
-                    ' Installation fee
-                    SalesInfo.InstallPrice = InstallCom
+                        SalesInfo.SalePrice = InstallRRP * InstallDisc + (EquipRRP - EquipDealerPart) * EquipDisc + EquipDealerPart
 
-                    ' Parts cost
-                    SalesInfo.OEMRevenue = DealerPartAmt ' Does not agree with TelSTor stock red tool on 2014 orders
+                        ' Sales comm==gross profit
+                        SalesInfo.GrossProfit = EquipComm ' Should only be equipment commission. Installation commission then becomes net dealer profit
 
-                    SalesInfo.GoodsDescription = GoodsDesc
+                        ' Gross Revenue
+                        SalesInfo.GrossRevenue = InstallCom + EquipComm + DealerPartAmt
 
-                    SalesInfo.MaintenanceTotal = MaintTotal
-                    ' This is the commission minus one month of service. Example: MaintComm 500
-                    ' and MaintMonth 50 give 450.
-                    SalesInfo.MaintenanceUpfrontCommission = MaintComm - MaintMonth
+                        ' Installation fee
+                        SalesInfo.InstallPrice = InstallCom
+
+                        ' Parts cost
+                        SalesInfo.OEMRevenue = DealerPartAmt ' Does not agree with TelSTor stock red tool on 2014 orders
+
+                        SalesInfo.GoodsDescription = GoodsDesc
+
+                        SalesInfo.MaintenanceTotal = MaintTotal
+                        ' This is the commission minus one month of service. Example: MaintComm 500
+                        ' and MaintMonth 50 give 450.
+                        SalesInfo.MaintenanceUpfrontCommission = MaintComm - MaintMonth
+                    Finally
+                        ReaderDisc?.Dispose()
+                        ReaderOrder?.Dispose()
+                        Reader?.Dispose()
+                    End Try
                 End Using
             End Using
 
