@@ -1,6 +1,3 @@
-Imports NexusDB.ADOProvider
-
-
 Namespace Pritetro
 
     ''' <summary>

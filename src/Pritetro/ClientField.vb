@@ -1,6 +1,5 @@
 Option Strict Off
 
-Imports System.Linq.Expressions
 Imports DevExpress.Xpo
 Imports Expand.Data.Objects
 Imports Expand.Pritetro.Helpers

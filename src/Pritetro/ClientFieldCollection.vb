@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports DevExpress.Xpo.DB.Helpers
 Namespace Pritetro
 
 

@@ -1,4 +1,3 @@
-Imports DevExpress.Xpo.DB.Helpers
 Imports NexusDB.ADOProvider
 Imports Microsoft.Win32
 Namespace Pritetro

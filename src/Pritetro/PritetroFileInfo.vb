@@ -1,4 +1,3 @@
-Imports DevExpress.Xpo.DB.Helpers
 Imports Expand.Core
 
 Namespace Pritetro
