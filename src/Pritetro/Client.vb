@@ -217,13 +217,13 @@ Namespace Pritetro
         ' come from the head entity.
         R.ID = EntityLink.CustomerId
 
-        Dim [OF] As New Global.Expand.Pritetro.ClientFieldCollection(Entity, R)
+        Dim Fields As New ClientFieldCollection(Entity, R)
 
         ' R is filled from the entity's values through the field collection, which was built over
         ' both objects.
-        [OF].UpdateValuesUsingBmsValues()
+        Fields.UpdateValuesUsingBmsValues()
 
-        [OF].Clear()
+        Fields.Clear()
 
         Return R
 
