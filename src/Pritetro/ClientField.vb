@@ -162,7 +162,7 @@ Public Class ClientField
                             ' The lookup is by Title because the getter returns Title. This lets a
                             ' value read from PRITETROValue be assigned here directly. A title not
                             ' present in this session throws, and PropertyChanged is not raised.
-                            Dim Entity = Me.BMSClient.Session.FindObject(Of Expand.Data.Objects.EntityCompanyType)(New DevExpress.Data.Filtering.BinaryOperator(New DevExpress.Data.Filtering.OperandProperty("Title"), New DevExpress.Data.Filtering.OperandValue(value), BinaryOperatorType.Equal))
+                            Dim Entity = Me.BMSClient.Session.FindObject(Of EntityCompanyType)(New BinaryOperator(New OperandProperty("Title"), New OperandValue(value), BinaryOperatorType.Equal))
 
                             If Entity IsNot Nothing Then
                                 BMSClient.CompanyType = Entity
@@ -171,7 +171,7 @@ Public Class ClientField
                                 Throw New InvalidOperationException("CompanyType Value was not found")
                             End If
                         End If
-                    ElseIf TypeOf value Is Expand.Data.Objects.EntityCompanyType Then
+                    ElseIf TypeOf value Is EntityCompanyType Then
                         BMSClient.CompanyType = value
                     Else
                         Throw New InvalidOperationException("CompanyType Value was not valid")
@@ -189,7 +189,7 @@ Public Class ClientField
                         If String.IsNullOrEmpty(value) Then
                             BMSClient.SectorEltera = Nothing
                         Else
-                            Dim Entity = Me.BMSClient.Session.FindObject(Of Expand.Data.Objects.EntitySectorEltera)(New DevExpress.Data.Filtering.BinaryOperator(New DevExpress.Data.Filtering.OperandProperty("Title"), New DevExpress.Data.Filtering.OperandValue(value), BinaryOperatorType.Equal))
+                            Dim Entity = Me.BMSClient.Session.FindObject(Of EntitySectorEltera)(New BinaryOperator(New OperandProperty("Title"), New OperandValue(value), BinaryOperatorType.Equal))
 
                             If Entity IsNot Nothing Then
                                 BMSClient.SectorEltera = Entity
@@ -197,7 +197,7 @@ Public Class ClientField
                                 Throw New InvalidOperationException("SectorEltera Value was not found")
                             End If
                         End If
-                    ElseIf TypeOf value Is Expand.Data.Objects.EntitySectorEltera Then
+                    ElseIf TypeOf value Is EntitySectorEltera Then
                         BMSClient.SectorEltera = value
                     Else
                         Throw New InvalidOperationException("SectorEltera Value was not valid")
@@ -225,7 +225,7 @@ Public Class ClientField
                         Else
                             ' The lookup is by key, not Title, because the getter for this field
                             ' returns the business unit Id.
-                            Dim Entity = Me.BMSClient.Session.GetObjectByKey(Of Expand.Data.Objects.EntityElteraBusinessUnit)(value)
+                            Dim Entity = Me.BMSClient.Session.GetObjectByKey(Of EntityElteraBusinessUnit)(value)
 
                             If Entity IsNot Nothing Then
                                 BMSClient.ElteraBusinessUnit = Entity
@@ -233,7 +233,7 @@ Public Class ClientField
                                 Throw New InvalidOperationException("ElteraBusinessUnit Value was not found")
                             End If
                         End If
-                    ElseIf TypeOf value Is Expand.Data.Objects.EntityElteraBusinessUnit Then
+                    ElseIf TypeOf value Is EntityElteraBusinessUnit Then
                         BMSClient.ElteraBusinessUnit = value
                     Else
                         Throw New InvalidOperationException("ElteraBusinessUnit Value was not valid")
@@ -434,7 +434,7 @@ Public Class ClientField
                         Else
                             ' The title is resolved to an id through the BMS session, because the
                             ' partner record stores only the id.
-                            Dim Entity = Me.BMSClient.Session.FindObject(Of Expand.Data.Objects.EntityCompanyType)(New DevExpress.Data.Filtering.BinaryOperator(New DevExpress.Data.Filtering.OperandProperty("Title"), New DevExpress.Data.Filtering.OperandValue(value), BinaryOperatorType.Equal))
+                            Dim Entity = Me.BMSClient.Session.FindObject(Of EntityCompanyType)(New BinaryOperator(New OperandProperty("Title"), New OperandValue(value), BinaryOperatorType.Equal))
 
                             If Entity IsNot Nothing Then
                                 PRITETROClient.CompanyTypeId = Entity.ID
@@ -442,8 +442,8 @@ Public Class ClientField
                                 Throw New InvalidOperationException("CompanyType Value was not found")
                             End If
                         End If
-                    ElseIf TypeOf value Is Expand.Data.Objects.EntityCompanyType Then
-                        PRITETROClient.CompanyTypeId = CType(value, Expand.Data.Objects.EntityCompanyType).ID
+                    ElseIf TypeOf value Is EntityCompanyType Then
+                        PRITETROClient.CompanyTypeId = CType(value, EntityCompanyType).ID
                     Else
                         Throw New InvalidOperationException("CompanyType Value was not valid")
                     End If
@@ -460,7 +460,7 @@ Public Class ClientField
                         If String.IsNullOrEmpty(value) Then
                             PRITETROClient.IndustrySectorId = 0
                         Else
-                            Dim Entity = Me.BMSClient.Session.FindObject(Of Expand.Data.Objects.EntitySectorEltera)(New DevExpress.Data.Filtering.BinaryOperator(New DevExpress.Data.Filtering.OperandProperty("Title"), New DevExpress.Data.Filtering.OperandValue(value), BinaryOperatorType.Equal))
+                            Dim Entity = Me.BMSClient.Session.FindObject(Of EntitySectorEltera)(New BinaryOperator(New OperandProperty("Title"), New OperandValue(value), BinaryOperatorType.Equal))
 
                             If Entity IsNot Nothing Then
                                 PRITETROClient.IndustrySectorId = Entity.ID
@@ -468,8 +468,8 @@ Public Class ClientField
                                 Throw New InvalidOperationException("SectorEltera Value was not found")
                             End If
                         End If
-                    ElseIf TypeOf value Is Expand.Data.Objects.EntitySectorEltera Then
-                        PRITETROClient.IndustrySectorId = CType(value, Expand.Data.Objects.EntitySectorEltera).ID
+                    ElseIf TypeOf value Is EntitySectorEltera Then
+                        PRITETROClient.IndustrySectorId = CType(value, EntitySectorEltera).ID
                     Else
                         Throw New InvalidOperationException("SectorEltera Value was not valid")
                     End If
@@ -498,10 +498,10 @@ Public Class ClientField
                             ' which requires an existing business unit.
                             Me.PRITETROClient.ElteraBusinessUnit = value
                         End If
-                    ElseIf TypeOf value Is Expand.Data.Objects.EntityElteraBusinessUnit Then
+                    ElseIf TypeOf value Is EntityElteraBusinessUnit Then
                         ' An entity is reduced to its Id, matching what the BMS getter returns for
                         ' comparison.
-                        Me.PRITETROClient.ElteraBusinessUnit = CType(value, Expand.Data.Objects.EntityElteraBusinessUnit).Id
+                        Me.PRITETROClient.ElteraBusinessUnit = CType(value, EntityElteraBusinessUnit).Id
                     Else
                         Throw New InvalidOperationException("ElteraBusinessUnit Value was not valid")
                     End If
@@ -522,7 +522,7 @@ Public Class ClientField
     ''' This is the XPO entity from the collection. Its Session is also used for partner-side id and
     ''' title lookups.
     ''' </summary>
-    Private ReadOnly Property BMSClient As Expand.Data.Objects.Entity
+    Private ReadOnly Property BMSClient As Entity
         Get
             Return Collection.BMSClient
         End Get
